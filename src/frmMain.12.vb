@@ -377,11 +377,11 @@ Fehler9:
 
   ''' <summary>
   ''' Turns the bearing into a 16-point compass name. Each sector is 22.5 degrees wide and centred
-  ''' on its point. For example E covers 78.75 to 101.25, so 100 gives "E". An empty box clears the
-  ''' label.
+  ''' on its point. For example E covers 78.75 to 101.25, so 100 gives "E". An empty box, or a text
+  ''' that is not a number such as "n.def." for two equal positions, clears the label.
   ''' </summary>
   Private Sub txtDirection_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtDirection.TextChanged
-    If txtDirection.Text = "" Then
+    If Not IsNumeric(txtDirection.Text) Then
       LblHR.Text = ""
     Else
       Dim sres As Double = CDbl(txtDirection.Text)

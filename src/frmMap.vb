@@ -1767,7 +1767,7 @@ Public Class frmMap
         bolReg = True
 
         sReg = "53"
-        frmMain.cbRegion.Text = "0° <= Longitude < 52° E  |  90° S <= Latitude < 64°"
+        frmMain.cbRegion.Text = "0° <= Longitude < 52° E  |  90° S <= Latitude < 64° S"
         dLmin = 0
         dLmax = 52
         dBmin = -90

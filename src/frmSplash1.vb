@@ -24,7 +24,7 @@ Public NotInheritable Class frmSplash1
             'and the rest: read...
             sr.ReadLine()
             ' Expected layout: header, call sign, own locator, header, region, dLmin, dLmax,
-            ' dBmin, dBmax, header, colour A, colour B, SEM flag, decimal separator.
+            ' dBmin, dBmax, header, colour A, colour B, SEM flag, decimal separator, eight display flags.
             sUser = sr.ReadLine()
             txtCall.Text = sUser
             frmMain.lblLis.Text = sUser
@@ -78,6 +78,17 @@ Public NotInheritable Class frmSplash1
 
             ' Replaces the separator found at 272, but lblDT keeps the value set from the culture.
             sDT = sr.ReadLine
+
+            ' The eight display flags in the order frmMain and FrmUser write them; FrmMain_Load
+            ' applies them. A missing line fails CBool and leads to the first-run path.
+            bolKM = CBool(sr.ReadLine)
+            bolMI = CBool(sr.ReadLine)
+            bolNM = CBool(sr.ReadLine)
+            bolKM84 = CBool(sr.ReadLine)
+            bolMI84 = CBool(sr.ReadLine)
+            bolNM84 = CBool(sr.ReadLine)
+            bolDir = CBool(sr.ReadLine)
+            bolRDir = CBool(sr.ReadLine)
 
             sr.Close()
         End Using ' beendet und disposed automatisch

@@ -148,7 +148,7 @@ Module modMain2
             Case "26"
                 If bolReg = True Then Return Region_Name
                 frmMap.rb26.Checked = True
-                Region_Name = "156° W <= Longitude < 104° W  | -12° S <= Latitude < 14° N"
+                Region_Name = "156° W <= Longitude < 104° W  |  12° S <= Latitude < 14° N"
                 dLmin = -156.0 : dLmax = -104.0 : dBmin = -12.0 : dBmax = 14.0
             Case "27"
                 If bolReg = True Then Return Region_Name
@@ -163,7 +163,7 @@ Module modMain2
             Case "29"
                 If bolReg = True Then Return Region_Name
                 frmMap.rb29.Checked = True
-                Region_Name = "0° E <= Longitude < 52° E  |  12° S <= Latitude < 14° N"
+                Region_Name = "0° <= Longitude < 52° E  |  12° S <= Latitude < 14° N"
                 dLmin = 0.0 : dLmax = 52.0 : dBmin = -12.0 : dBmax = 14.0
             Case "30"
                 If bolReg = True Then Return Region_Name

@@ -27,6 +27,18 @@ Public MustInherit Class ProgramTest
         End Get
     End Property
 
+    Protected ReadOnly Property Map As frmMap
+        Get
+            Return Program.Forms.frmMap
+        End Get
+    End Property
+
+    Protected ReadOnly Property Settings As FrmUser
+        Get
+            Return Program.Forms.FrmUser
+        End Get
+    End Property
+
     Protected ReadOnly Property Splash As frmSplash1
         Get
             Return Program.Forms.frmSplash1
@@ -46,6 +58,13 @@ Public MustInherit Class ProgramTest
         Next
         lines.Add("[End of file]")
         File.WriteAllLines("QTH-Locator.ini", lines)
+        Launch()
+    End Sub
+
+    ''' <summary>
+    ''' Starts the splash as the program does and waits until it has opened the main window.
+    ''' </summary>
+    Protected Sub Launch()
         Splash.Show()
         WaitFor(Function() Main.Visible)
     End Sub
