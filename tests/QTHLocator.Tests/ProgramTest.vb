@@ -15,6 +15,13 @@ Public MustInherit Class ProgramTest
     ''' </summary>
     Protected ReadOnly DT As String = Mid(CStr(1.2), 2, 1)
 
+    ''' <summary>
+    ''' A number as the program shows it, in the current culture.
+    ''' </summary>
+    Protected Shared Function Num(text As String) As Double
+        Return Double.Parse(text, Globalization.CultureInfo.CurrentCulture)
+    End Function
+
     Protected Sub New()
         Dim folder As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
         Directory.CreateDirectory(folder)
@@ -93,6 +100,13 @@ Public MustInherit Class ProgramTest
                 box.Text &= e.KeyChar
             End If
         Next
+    End Sub
+
+    ''' <summary>
+    ''' A mouse click on a control that has no PerformClick, such as a label or a picture box.
+    ''' </summary>
+    Protected Shared Sub ClickOn(target As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(target, {EventArgs.Empty})
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
