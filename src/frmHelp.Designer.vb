@@ -33,8 +33,8 @@ Partial Class frmHelp
         Me.txtHelp.ReadOnly = True
         Me.txtHelp.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
         Me.txtHelp.TabIndex = 0
-        Me.txtHelp.Text = "Your WW-Locator: your own station's WW-Locator (Maidenhead), 2 to 10 characters, or 12 with the box ticked. Distances and directions are measured from here." & vbCrLf & vbCrLf &
-            "WW-Locator (new): the other station's WW-Locator. Its coordinates, old QTH-Locator, OLC, distances and directions are filled as you type." & vbCrLf & vbCrLf &
+        Me.txtHelp.Text = "Your WW-Locator: your own station's WW-Locator (Maidenhead), 2 to 12 characters. Distances and directions are measured from here." & vbCrLf & vbCrLf &
+            "WW-Locator (new): the other station's WW-Locator. Its coordinates, old QTH-Locator, OLC, distances and directions are filled as you type. The button beside it swaps it with your WW-Locator." & vbCrLf & vbCrLf &
             "QTH-Locator (old): the old regional locator, up to 5 characters, read in the chosen region. 1. Digit and 2. Digit list the letters allowed there." & vbCrLf & vbCrLf &
             "Region: one of the 56 regions of the old locator. It follows the other station's position, or choose it in the list or on the map." & vbCrLf & vbCrLf &
             "OpenLocationCode: the Open Location Code of the other station, 8 characters, ""+"", then up to 3 more." & vbCrLf & vbCrLf &
