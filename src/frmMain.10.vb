@@ -20,6 +20,7 @@ Partial Public Class frmMain
         Dim dG As Double
         Dim dM As Double
         Dim dS As Double
+        On Error GoTo Fehler
         ' Empty text counts as valid: txtFGB is cleared and the colour reset. The jump to ENDE
         ' skips the success path, so LblError keeps whatever it last showed.
         If sFGBgms = "" Then
@@ -93,6 +94,15 @@ Partial Public Class frmMain
             End If
             lPosition = lPosition + 1
         Loop
+        ' The text has to end with its last mark, so text without any mark, or with digits after the
+        ' last one as in 52°30, is not taken.
+        If InStr("°'""", Mid(sFGBgms, Len(sFGBgms), 1)) = 0 Then
+            txtFGB.Text = ""
+            txtFGBgms.BackColor = ColRed.BackColor
+            If bolSEM Then LblError.Text = "Latitude in ° ' "" has to end" & vbCrLf & "with a    °    '    or    ""    character."
+            FGBgms_Test = False
+            GoTo ENDE
+        End If
         iTrennzeichen = 0
         iGradzeichen = 0
         iMinutenzeichen = 0
@@ -140,33 +150,32 @@ Partial Public Class frmMain
             If iSekundenzeichen > 0 Then
                 dS = Mid(sFGBgms, iMinutenzeichen + 1, iSekundenzeichen - iMinutenzeichen - 1)
             End If
-            ' With minutes and seconds both zero, degrees above -180 up to 180 pass. Once minutes
-            ' or seconds are positive, the next check narrows this to above -179 up to 179.
-            If dM = 0 And dS = 0 And (dG <= -180 Or dG > 180) Then
+            ' With minutes and seconds both zero, degrees from -90 up to but not including 90 pass.
+            ' Once minutes or seconds are positive, the next check narrows this to -89 up to 89.
+            If dM = 0 And dS = 0 And (dG < -90 Or dG >= 90) Then
                 txtFGB.Text = ""
                 txtFGBgms.BackColor = ColRed.BackColor
                 If bolSEM Then LblError.Text = "Error in latitude in ° ' "" :" & vbCrLf & "Degree value out of range." & vbCrLf & "-90° <= degrees < 90° in this case"
                 FGBgms_Test = False
                 GoTo ENDE
             End If
-            If (dM > 0 Or dS > 0) And (dG <= -179 Or dG > 179) Then
+            If (dM > 0 Or dS > 0) And (dG < -89 Or dG > 89) Then
                 txtFGB.Text = ""
                 txtFGBgms.BackColor = ColRed.BackColor
                 If bolSEM Then LblError.Text = "Error in latitude in ° ' "" :" & vbCrLf & "Degree value out of range." & vbCrLf & "-89° <= degrees < 89° in this case."
                 FGBgms_Test = False
                 GoTo ENDE
             End If
-            ' Minutes are checked only when degrees are non-zero and seconds lie strictly between
-            ' 0 and 60. Values from 0 up to but not including 60 pass.
-            If dG <> 0 And dS > 0 And dS < 60 And (dM < 0 Or dM >= 60) Then
+            ' Minutes from 0 up to but not including 60 pass.
+            If dM < 0 Or dM >= 60 Then
                 txtFGB.Text = ""
                 txtFGBgms.BackColor = ColRed.BackColor
                 If bolSEM Then LblError.Text = "Error in latitude in ° ' "" :" & vbCrLf & "Minutes value out of range." & vbCrLf & "0' <= minutes < 60' "
                 FGBgms_Test = False
                 GoTo ENDE
             End If
-            ' Seconds are checked only when degrees are non-zero and minutes are below 60.
-            If dG <> 0 And dM < 60 And (dS >= 60 Or dS < 0) Then
+            ' Seconds are checked when minutes are below 60.
+            If dM < 60 And (dS >= 60 Or dS < 0) Then
                 txtFGB.Text = ""
                 txtFGBgms.BackColor = ColRed.BackColor
                 If bolSEM Then LblError.Text = "Error in latitude in ° ' "" :" & vbCrLf & "Seconds value out of range." & vbCrLf & " 0""  <= seconds < 60"" " & " in this case."
@@ -207,24 +216,23 @@ Partial Public Class frmMain
                     If iMinutenzeichen > 0 Then
                         dM = Mid(sFGBgms, iGradzeichen + 1, iMinutenzeichen - iGradzeichen - 1)
                     End If
-                    ' Without minutes, -180 <= degrees < 180 passes. With positive minutes, the
-                    ' next check allows -179 <= degrees <= 179. Minutes must lie in 0 <= m < 60
-                    ' when degrees are non-zero.
-                    If dM = 0 And (dG < -180 Or dG >= 180) Then
+                    ' Without minutes, -90 <= degrees < 90 passes. With positive minutes, the
+                    ' next check allows -89 <= degrees <= 89. Minutes must lie in 0 <= m < 60.
+                    If dM = 0 And (dG < -90 Or dG >= 90) Then
                         txtFGB.Text = ""
                         txtFGBgms.BackColor = ColRed.BackColor
-                        If bolSEM Then LblError.Text = "Error in latitude in ° ' "" :" & vbCrLf & "Degrees value out of range." & vbCrLf & "-180° <= Lat < 180° in this case."
+                        If bolSEM Then LblError.Text = "Error in latitude in ° ' "" :" & vbCrLf & "Degrees value out of range." & vbCrLf & "-90° <= Lat < 90° in this case."
                         FGBgms_Test = False
                         GoTo ENDE
                     End If
-                    If dM > 0 And (dG < -179 Or dG > 179) Then
+                    If dM > 0 And (dG < -89 Or dG > 89) Then
                         txtFGB.Text = ""
                         txtFGBgms.BackColor = ColRed.BackColor
                         If bolSEM Then LblError.Text = "Error in latitude in ° ' "" :" & vbCrLf & "Degrees value out of range." & vbCrLf & "-89° <= Lat < 89° in this case."
                         FGBgms_Test = False
                         GoTo ENDE
                     End If
-                    If dG <> 0 And (dM < 0 Or dM >= 60) Then
+                    If dM < 0 Or dM >= 60 Then
                         txtFGB.Text = ""
                         txtFGBgms.BackColor = ColRed.BackColor
                         If bolSEM Then LblError.Text = "Error in latitude in ° ' "" :" & vbCrLf & "Minutes value out of range." & vbCrLf & "0' <= Lat < 60' "
@@ -255,11 +263,11 @@ Partial Public Class frmMain
             If iGradzeichen > 0 Then
                 dG = Mid(sFGBgms, 1, iGradzeichen - 1)
             End If
-            ' Degrees only: -180 <= degrees <= 180 passes.
-            If dG < -180 Or dG > 180 Then
+            ' Degrees only: -90 <= degrees < 90 passes.
+            If dG < -90 Or dG >= 90 Then
                 txtFGB.Text = ""
                 txtFGBgms.BackColor = ColRed.BackColor
-                If bolSEM Then LblError.Text = "Error in latitude in ° ' "" :" & vbCrLf & "Degree value out of range." & vbCrLf & "-180° <= Degree value < 180° in this case"
+                If bolSEM Then LblError.Text = "Error in latitude in ° ' "" :" & vbCrLf & "Degree value out of range." & vbCrLf & "-90° <= Degree value < 90° in this case"
                 FGBgms_Test = False
                 GoTo ENDE
             End If
@@ -321,23 +329,22 @@ Partial Public Class frmMain
                 dS = Mid(sFGBgms, iGradzeichen + 1, iSekundenzeichen - iGradzeichen - 1)
             End If
 
-            ' Without seconds, degrees from -180 to 180 inclusive pass. With positive seconds,
-            ' degrees must lie strictly between -179 and 179. Seconds are then held to 0 <= s < 60
-            ' when degrees are non-zero.
-            If dS = 0 And (dG < -180 Or dG > 180) Then
+            ' Without seconds, degrees from -90 up to but not including 90 pass. With positive
+            ' seconds, degrees must lie from -89 to 89. Seconds are then held to 0 <= s < 60.
+            If dS = 0 And (dG < -90 Or dG >= 90) Then
                 txtFGB.Text = ""
                 txtFGBgms.BackColor = ColRed.BackColor
-                If bolSEM Then LblError.Text = "Error in latitude in ° ' "" :" & vbCrLf & "Degree value out of range." & vbCrLf & "-180° <= Degree value < 180° in this case"
+                If bolSEM Then LblError.Text = "Error in latitude in ° ' "" :" & vbCrLf & "Degree value out of range." & vbCrLf & "-90° <= Degree value < 90° in this case"
                 FGBgms_Test = False
                 GoTo ENDE
-            ElseIf dS > 0 And (dG <= -179 Or dG >= 179) Then
+            ElseIf dS > 0 And (dG < -89 Or dG > 89) Then
                 txtFGB.Text = ""
                 txtFGBgms.BackColor = ColRed.BackColor
-                If bolSEM Then LblError.Text = "Error in latitude in ° ' "" :" & vbCrLf & "Degree value out of range." & vbCrLf & "-179° <= Degree value < 179° in this case."
+                If bolSEM Then LblError.Text = "Error in latitude in ° ' "" :" & vbCrLf & "Degree value out of range." & vbCrLf & "-89° <= Degree value < 89° in this case."
                 FGBgms_Test = False
                 GoTo ENDE
             End If
-            If dG <> 0 And (dS < 0 Or dS >= 60) Then
+            If dS < 0 Or dS >= 60 Then
                 txtFGB.Text = ""
                 txtFGBgms.BackColor = ColRed.BackColor
                 If bolSEM Then LblError.Text = "Error in latitude in ° ' "" :" & vbCrLf & "Seconds value out of range." & vbCrLf & " 0""  < seconds < 60""  in this case."
@@ -406,7 +413,7 @@ Partial Public Class frmMain
             End If
 
             ' Zero seconds allow minutes from -59 to 59. Positive seconds allow -60 < minutes <
-            ' 60. Seconds are range-checked only when minutes are non-zero.
+            ' 60. Seconds must lie from 0 up to but not including 60.
             If dS = 0 And (dM < -59 Or dM > 59) Then
                 txtFGB.Text = ""
                 txtFGBgms.BackColor = ColRed.BackColor
@@ -421,7 +428,7 @@ Partial Public Class frmMain
                 GoTo ENDE
             End If
 
-            If dM <> 0 And (dS < 0 Or dS >= 60) Then
+            If dS < 0 Or dS >= 60 Then
                 txtFGB.Text = ""
                 txtFGBgms.BackColor = ColRed.BackColor
                 If bolSEM Then LblError.Text = "Error in latitude in ° ' "" :" & vbCrLf & "Seconds value out of range." & vbCrLf & " 0"" < seconds < 60"" in this case"
@@ -510,12 +517,19 @@ Partial Public Class frmMain
                 GoTo ENDE
             End If
         End If
-        ' Reached only when no test rejected the text. This includes text with none of °, ' and ",
-        ' which no test examines, so "12.5" passes. LblError is cleared here whether or not bolSEM
-        ' is set, and txtFGB is left as it is.
+        ' Reached only when no test rejected the text. LblError is cleared here whether or not
+        ' bolSEM is set, and txtFGB is left as it is.
         txtFGBgms.BackColor = ColWin.BackColor
         LblError.Text = ""
         FGBgms_Test = True
+        GoTo ENDE
+Fehler:
+        ' A piece that is empty or no number, such as the degrees in °30' or in 1-2°, or marks in
+        ' the wrong order, fail their conversion and end here.
+        txtFGB.Text = ""
+        txtFGBgms.BackColor = ColRed.BackColor
+        If bolSEM Then LblError.Text = "Error in latitude in ° ' "" :" & vbCrLf & "a value is missing or the marks are in the wrong order."
+        FGBgms_Test = False
 ENDE:
 
     End Function

@@ -112,11 +112,12 @@ Partial Public Class frmMain
           End If
         End If
         If i999 = 4 Then
-          sBst = Mid$(sBit, 3, 1)
+          sBst = Mid$(sBit, 4, 1)
           nBuffer = Asc(sBst)
           bereichUCASE = UCase$(sBst)
+          ' The fourth character is one of the ten digits 0 to 9.
           iBst1 = Asc(Mid$(bereich123, 1, 1))
-          iBst999 = Asc(Mid$(bereich123, Len(bereich123), 1))
+          iBst999 = Asc("9")
           If iBst1 < iBst999 Then
             nBuffer = iBst1
             iBst1 = iBst999
@@ -127,7 +128,7 @@ Partial Public Class frmMain
             txtFL.Text = ""
             If bolSEM = True Then
               LblError.Text = "Only digits  0  to  9  are " & vbNewLine & _
-                              "allowed for the third digit."
+                              "allowed for the fourth digit."
             End If
             Return False
           End If
@@ -388,7 +389,7 @@ Fehler9:
       Select Case sres
         ' Select Case takes the first case that matches, so a value on a shared boundary, such as
         ' 11.25, goes to the earlier sector, here N.
-        Case 348.75 To 364, 99, (11.25 * 0) To (11.25 * 1)
+        Case 348.75 To 364, (11.25 * 0) To (11.25 * 1)
           LblHR.Text = "N"
         Case (11.25 * 1) To (11.25 * 3)
           LblHR.Text = "NNE"

@@ -380,8 +380,11 @@ Fehler:
         'Berechnung starten, wenn und nur wenn Längen und breitengrade vorhanden sind
         If Len(t2E) = 2 Or Len(t2E) = 4 Or Len(t2E) = 6 Or Len(t2E) = 8 Or Len(t2E) = 10 Or Len(t2E) = 12 Then
             ' The distance needs the first station's decimal fields, and without them nothing is
-            ' computed.
-            If txtFGL.Text = "" Or txtFGB.Text = "" Then Exit Sub
+            ' computed; bolELOC is cleared so the other fields are not blocked.
+            If txtFGL.Text = "" Or txtFGB.Text = "" Then
+                bolELOC = False
+                Exit Sub
+            End If
             ' hier steht drin was von 2 nach 1 und errechnet werden soll.  t2E 2. Locator EL
             dELd = Loc2Laenge(txtEL.Text)
             dEBd = Loc2Breite(txtEL.Text)

@@ -130,7 +130,7 @@ Err_:
             ' The regional locator is cut to the input precision: 4 characters give 2, and 2, 6,
             ' 8, 10 or 12 give 5.
             Select Case Len(txtFL.Text)
-                Case 1, 2, 3, 5, 7, 9, 11
+                Case 1, 3, 5, 7, 9, 11
                     txtQTHLoc.Text = ""
                 Case 4
                     txtQTHLoc.Text = Mid(DegDec2QRALoc(dFLd, dFBd), 1, 2)
@@ -484,8 +484,8 @@ Err_:
     End Sub
     Private Sub ELPositionieren(EigenLoc As String)
 
-        Dim dLaenge As Integer = Loc2Laenge(txtEL.Text)
-        Dim dBreite As Integer = Loc2Breite(txtEL.Text)
+        Dim dLaenge As Double = Loc2Laenge(txtEL.Text)
+        Dim dBreite As Double = Loc2Breite(txtEL.Text)
         Dim nX As Integer, nY As Integer
 
         nY = (90 - dBreite) * 489 / 180 - 5

@@ -147,6 +147,16 @@ Partial Public Class frmMain
             Exit Function
         End If
 
+        ' A sign alone is no number yet; a separator alone stands for 0, as its rewrite above shows.
+        If sFGL = "-" Or sFGL = "+" Then
+            txtFGLgms.Text = ""
+            txtFGL.BackColor = ColRed.BackColor
+            If (bolSEM) Then LblError.Text =
+                "Longitude in degrees contains" & vbNewLine & "no digit."
+            FGL_Test = False
+            Exit Function
+        End If
+
         ' Checking whether the longitude in degrees is less than - 180 or greater than + 180.
         If (CDbl(sFGL) = 180) Then
             ' Reached for any text equal in value to 180, such as "180", "+180" or "180.0" with
@@ -314,6 +324,16 @@ Partial Public Class frmMain
             If (bolSEM) Then LblError.Text =
                 "Latitude in degrees contains the" & vbNewLine &
                 "character  +  not as the first character."
+            FGB_Test = False
+            Exit Function
+        End If
+
+        ' A sign alone is no number yet; a separator alone stands for 0, as its rewrite above shows.
+        If sFGB = "-" Or sFGB = "+" Then
+            txtFGBgms.Text = ""
+            txtFGB.BackColor = ColRed.BackColor
+            If (bolSEM) Then LblError.Text =
+                "Latitude in degrees contains" & vbNewLine & "no digit."
             FGB_Test = False
             Exit Function
         End If

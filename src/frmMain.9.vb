@@ -24,6 +24,7 @@ Partial Public Class frmMain
 		Dim iGradstellen As Integer
 		Dim iMgradstellen As Integer
 		Dim iSgradstellen As Integer
+		On Error GoTo Fehler
 
 		' If sFGLgms is zero-length:
 		If sFGLgms = "" Then
@@ -91,6 +92,15 @@ Partial Public Class frmMain
 					Exit Function
 				End If
 			Next
+			' The text has to end with its last mark, so text without any mark, or with digits after
+			' the last one as in 13°30, is not taken.
+			If InStr("°'""", Mid(sFGLgms, Len(sFGLgms), 1)) = 0 Then
+				txtFGL.Text = ""
+				txtFGLgms.BackColor = ColRed.BackColor
+				If bolSEM = True Then LblError.Text = "Longitude in ° ' "" has to end" & ControlChars.NewLine & "with a    °    '    or    ""    character."
+				FGLgms_Test = False
+				Exit Function
+			End If
 			iTrennstellen = 0
 			iGradstellen = 0
 			iMgradstellen = 0
@@ -132,7 +142,7 @@ Partial Public Class frmMain
 					' Degrees are the text before °, minutes the text between ° and ', seconds the
 					' text between ' and ". 10°50'19.68" gives 10, 50 and 19.68. CDbl raises an
 					' exception for an empty or non-numeric piece, for example when ° is the first
-					' character, and nothing here catches it.
+					' character, and Fehler below refuses the text.
 					dLgms = CDbl(Mid(sFGLgms, 1, iGradstellen - 1))
 				End If
 				If iMgradstellen > 0 Then
@@ -149,27 +159,25 @@ Partial Public Class frmMain
 					FGLgms_Test = False
 					Exit Function
 				End If
-				' Any positive minutes or seconds narrow the bound to -179 < degrees <= 179.
+				' Any positive minutes or seconds narrow the bound to -179 <= degrees <= 179.
 				' Negative minutes or seconds are not > 0, so they leave the wider bound in force.
-				If (dMgms > 0 Or dSgms > 0) And (dLgms <= -179 Or dLgms > 179) Then
+				If (dMgms > 0 Or dSgms > 0) And (dLgms < -179 Or dLgms > 179) Then
 					txtFGL.Text = ""
 					txtFGLgms.BackColor = ColRed.BackColor
 					If bolSEM = True Then LblError.Text = "Error in longitude in ° ' "" :" & ControlChars.NewLine & "Degree value out of range." & ControlChars.NewLine & "-179° <= degrees < 179° "
 					FGLgms_Test = False
 					Exit Function
 				End If
-				' Minutes are range-checked only when degrees are non-zero and seconds lie
-				' strictly between 0 and 60.
-				If dLgms <> 0 And dSgms > 0 And dSgms < 60 And (dMgms < 0 Or dMgms >= 60) Then
+				' Minutes must lie from 0 up to but not including 60.
+				If dMgms < 0 Or dMgms >= 60 Then
 					txtFGL.Text = ""
 					txtFGLgms.BackColor = ColRed.BackColor
 					If bolSEM = True Then LblError.Text = "Error in longitude in ° ' "" :" & ControlChars.NewLine & "Minutes value out of range." & ControlChars.NewLine & "0' <= minutes < 60' "
 					FGLgms_Test = False
 					Exit Function
 				End If
-				' Seconds are range-checked only when degrees are non-zero and minutes are below
-				' 60.
-				If dLgms <> 0 And dMgms < 60 And (dSgms >= 60 Or dSgms < 0) Then
+				' Seconds are range-checked when minutes are below 60.
+				If dMgms < 60 And (dSgms >= 60 Or dSgms < 0) Then
 					txtFGL.Text = ""
 					txtFGLgms.BackColor = ColRed.BackColor
 					If bolSEM = True Then LblError.Text = "Error in longitude in ° ' "" :" & ControlChars.NewLine & "Seconds value out of range." & ControlChars.NewLine & " 0""  <= seconds < 60""  in this case."
@@ -226,8 +234,8 @@ Partial Public Class frmMain
 					FGLgms_Test = False
 					Exit Function
 				End If
-				' Minutes are range-checked only when degrees are non-zero.
-				If dLgms <> 0 And (dMgms < 0 Or dMgms >= 60) Then
+				' Minutes must lie from 0 up to but not including 60.
+				If dMgms < 0 Or dMgms >= 60 Then
 					txtFGL.Text = ""
 					txtFGLgms.BackColor = ColRed.BackColor
 					If bolSEM = True Then LblError.Text = "Error in longitude in ° ' "" :" & ControlChars.NewLine & "Minutes value out of range." & ControlChars.NewLine & "0' <= Lon < 60' "
@@ -321,7 +329,7 @@ Partial Public Class frmMain
 					dSgms = CDbl(Mid(sFGLgms, iGradstellen + 1, (iSgradstellen - iGradstellen - 1)))
 				End If
 				' With zero seconds degrees may be -180 to 180 inclusive. With positive seconds
-				' both ends are exclusive: -179 < degrees < 179.
+				' the bound is -179 <= degrees <= 179.
 				If dSgms = 0 And (dLgms < -180 Or dLgms > 180) Then
 					txtFGL.Text = ""
 					txtFGLgms.BackColor = ColRed.BackColor
@@ -329,15 +337,15 @@ Partial Public Class frmMain
 					FGLgms_Test = False
 					Exit Function
 				End If
-				If dSgms > 0 And (dLgms <= -179 Or dLgms >= 179) Then
+				If dSgms > 0 And (dLgms < -179 Or dLgms > 179) Then
 					txtFGL.Text = ""
 					txtFGLgms.BackColor = ColRed.BackColor
 					If bolSEM = True Then LblError.Text = "Error in longitude in ° ' "" :" & ControlChars.NewLine & "Degree value out of range." & ControlChars.NewLine & "-179° <= Degree value < 179° in this case."
 					FGLgms_Test = False
 					Exit Function
 				End If
-				' Seconds are range-checked only when degrees are non-zero.
-				If dLgms <> 0 And (dSgms < 0 Or dSgms >= 60) Then
+				' Seconds must lie from 0 up to but not including 60.
+				If dSgms < 0 Or dSgms >= 60 Then
 					txtFGL.Text = ""
 					txtFGLgms.BackColor = ColRed.BackColor
 					If bolSEM = True Then LblError.Text = "Error in longitude in ° ' "" :" & ControlChars.NewLine & "Seconds value out of range." & ControlChars.NewLine & " 0""  < seconds < 60""  in this case."
@@ -415,8 +423,8 @@ Partial Public Class frmMain
 					FGLgms_Test = False
 					Exit Function
 				End If
-				' Seconds are range-checked only when minutes are non-zero.
-				If dMgms <> 0 And (dSgms < 0 Or dSgms >= 60) Then
+				' Seconds must lie from 0 up to but not including 60.
+				If dSgms < 0 Or dSgms >= 60 Then
 					txtFGL.Text = ""
 					txtFGLgms.BackColor = ColRed.BackColor
 					If bolSEM = True Then LblError.Text = "Error in longitude in ° ' "" :" & ControlChars.NewLine & "Seconds value out of range." & ControlChars.NewLine & " 0"" < seconds < 60"" in this case"
@@ -509,14 +517,20 @@ Partial Public Class frmMain
 				End If
 			End If
 
-			' Reached when no branch rejected the text. This includes text with none of °, ' or ",
-			' which gets no range check at all.
+			' Reached when no branch rejected the text.
 			txtFGLgms.BackColor = ColWin.BackColor
 			LblError.Text = ""
 			FGLgms_Test = True
 			Exit Function
 		End If
-
+		Exit Function
+Fehler:
+		' A piece that is empty or no number, such as the degrees in °30' or in 1-2°, or marks in
+		' the wrong order, fail their conversion and end here.
+		txtFGL.Text = ""
+		txtFGLgms.BackColor = ColRed.BackColor
+		If bolSEM = True Then LblError.Text = "Error in longitude in ° ' "" :" & ControlChars.NewLine & "a value is missing or the marks are in the wrong order."
+		FGLgms_Test = False
 	End Function
 
 End Class

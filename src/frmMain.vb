@@ -256,6 +256,7 @@ Partial Public Class frmMain
 
         txtQTHLoc.Text = ""
         txtFL.Text = ""
+        txtOLC.Text = ""
 
         txtDistanceKM.Text = ""
         txtDistanceMI.Text = ""

@@ -24,7 +24,7 @@ Public NotInheritable Class frmSplash1
             'and the rest: read...
             sr.ReadLine()
             ' Expected layout: header, call sign, own locator, header, region, dLmin, dLmax,
-            ' dBmin, dBmax, header, colour A, colour B, SEM flag, decimal separator, eight display flags.
+            ' dBmax, dBmin, header, colour A, colour B, SEM flag, decimal separator, eight display flags.
             sUser = sr.ReadLine()
             txtCall.Text = sUser
             frmMain.lblLis.Text = sUser
@@ -39,8 +39,8 @@ Public NotInheritable Class frmSplash1
             frmMain.cbRegion.SelectedIndex = CInt(sReg) - 1
             dLmin = sr.ReadLine
             dLmax = sr.ReadLine
-            dBmin = sr.ReadLine
             dBmax = sr.ReadLine
+            dBmin = sr.ReadLine
 
             ' bei Bedarf Eigenschaften initialisieren:
             sr.ReadLine()  ' z.B. [Lettering] vorher lesen
@@ -176,11 +176,20 @@ error_Handler:
             sw.WriteLine(frmMain.txtEL.Text)
 
             sw.WriteLine("[Region]")
-            sw.WriteLine(frmMain.cbRegion.Text)
+            sw.WriteLine(sReg)
             sw.WriteLine(dLmin)
             sw.WriteLine(dLmax)
             sw.WriteLine(dBmax)
             sw.WriteLine(dBmin)
+            sw.WriteLine("[Color]")
+            sw.WriteLine(CObj(colA))
+            sw.WriteLine(CObj(colB))
+            sw.WriteLine(bolSEM)
+            sw.WriteLine(sDT)
+            For Each bolAnzeige As Boolean In {bolKM, bolMI, bolNM, bolKM84, bolMI84, bolNM84, bolDir, bolRDir}
+                sw.WriteLine(bolAnzeige)
+            Next
+            sw.WriteLine("[End of file]")
 
             sw.Close()
         End Using ' beendet und disposed automatisch

@@ -72,11 +72,11 @@ Public Class FrmUser
             e.KeyChar = Chr(0)
             Exit Sub
         End If
-        If Len(txtEL.Text) = 11 And (Asc(st2) > 57 Or (Asc(st2) <> 8 And Asc(st2) < 48)) Then
+        If Len(txtEL.Text) = 10 And (Asc(st2) > 57 Or (Asc(st2) <> 8 And Asc(st2) < 48)) Then
             e.KeyChar = Chr(0)
             Exit Sub
         End If
-        If Len(txtEL.Text) = 12 And (Asc(st2) > 57 Or (Asc(st2) <> 8 And Asc(st2) < 48)) Then
+        If Len(txtEL.Text) = 11 And (Asc(st2) > 57 Or (Asc(st2) <> 8 And Asc(st2) < 48)) Then
             e.KeyChar = Chr(0)
             Exit Sub
         End If
@@ -167,10 +167,11 @@ L0:
             writer.WriteLine("[User]")
             sUser = txtUser.Text
             sEL = txtEL.Text
-            ' An empty name is replaced by BenutzerName() only in the text box, which is what gets
-            ' written to the file.
+            ' An empty name is replaced by BenutzerName() in the text box, which is what gets written
+            ' to the file, and in sUser.
             If sUser = "" Then
                 txtUser.Text = BenutzerName()
+                sUser = txtUser.Text
             End If
             frmMain.lblLis.Text = sUser
             frmMain.txtEL.Text = txtEL.Text
@@ -322,6 +323,7 @@ L0:
             frmMain.txtDistanceMI84.Text = ""
             frmMain.txtDistanceNM84.Text = ""
             frmMain.txtDirection.Text = ""
+            frmMain.TxtRDirection.Text = ""
         End If
 
     End Sub

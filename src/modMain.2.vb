@@ -124,8 +124,8 @@ Partial Module modMain
                 sFL = Mid(sFLo, i, 1)
 
                 Select Case sFL
-                    Case "A" To "X"
-                    Case "a" To "x"
+                    Case "A" To "R"
+                    Case "a" To "r"
                         FL_Pruefen = True
                     Case Else
                         frmMain.txtFL.BackColor = frmMain.ColRed.BackColor

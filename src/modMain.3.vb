@@ -450,8 +450,9 @@ Partial Module modMain
         ' Überprüfung bei 9 teiligen OLC-code (4 Erweiterungen)
 
         If Len(sOLC) = 9 Then
-            ' For a nine-character entry the result depends on the ninth character alone, which
-            ' must be "+". For example, "8FVC9G8F+" passes.
+            ' For a nine-character entry the first eight characters are checked as an eight-character
+            ' code, and the ninth must be "+". For example, "8FVC9G8F+" passes.
+            If OLC_Pruefen(Left(sOLC, 8)) = False Then Return (False)
             Chk9 = Mid(sOLC, 9, 1)
             Select Case Chk9
                 Case "+"
@@ -929,7 +930,7 @@ Partial Module modMain
                     Return (False)
             End Select
 
-            If Len(OLC_Pruefen) > 12 Then
+            If Len(sOLC) > 12 Then
                 If bolSEM = True Then
                     frmMain.LblError.Text = "Only the first 12 digits including + " & vbNewLine &
                     "of OLC are evaluated."

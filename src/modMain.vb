@@ -192,7 +192,7 @@ Fehler:
         Dim Regel As Single
         ' A positive difference (F east of E) keeps the angle; zero or negative turns it into 360
         ' minus the angle. The result is rounded to 2 decimals.
-        Regel = DeltaLaenge(dLaengeE, dLaengeF)
+        Regel = DeltaLaenge(eLaenge, fLaenge)
         If Regel > 0 And Regel <= 360 Then
             RichtungHin = Math.Round(RHin, 2)
         End If
@@ -496,6 +496,7 @@ Fehler:
             Y2 = "0" & dezimalgradx.ToString
         ElseIf dezimalgradx = 60 Then
             x2 = x2 + 1
+            Y1 = Format(x2, "00")
             dezimalgradx = 0
             Y2 = "00"
             If x2 = 60 Then

@@ -807,9 +807,13 @@ Module modMain2
             ' centre. Example: "3" gives (7 - 3) * 0.125 + 0.0625 = 0.5625.
             d3 = (7 - s3) * 0.125 + 0.0625
             s4 = Mid(sQRALoc, 4, 1)
-            ' The 2° cell is split into ten 0.2° longitude bands, and digit 1 is the western band.
+            ' The 2° cell is split into ten 0.2° longitude bands, and digit 1 is the western band;
+            ' "0" stands for the tenth band, as in five-character locators.
             ' + 0.1 moves to the band centre. Example: "4" gives 3 * 0.2 + 0.1 = 0.7. So "CD34" in
             ' region 13 decodes to longitude 4 + 0.7 = 4.7 and latitude 43 + 0.5625 = 43.5625.
+            If s4 = "0" Then
+                s4 = "10"
+            End If
             d4 = (CDbl(s4) - 1) * 0.2 + 0.1
             frmMain.txtFGL.Text = Math.Round(FGLS + d4, 13)
             frmMain.txtFGB.Text = Math.Round(FBRS + d3, 13)

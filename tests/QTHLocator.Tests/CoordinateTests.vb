@@ -58,6 +58,33 @@ Public Class CoordinateTests
         Assert.Contains("Minutes value out of range", Main.LblError.Text)
         Assert.Equal("", Main.txtFGL.Text)
         Assert.Equal(Main.ColRed.BackColor, Main.txtFGLgms.BackColor)
+
+        Main.txtFGLgms.Text = "0°75'0"""
+        Assert.Contains("Minutes value out of range", Main.LblError.Text)
+        Main.txtFGLgms.Text = "-179°30'0"""
+        Assert.Equal("-179" & DT & "5", Main.txtFGL.Text)
+        ' A missing piece, and text that does not end with a mark, are refused.
+        Main.txtFGLgms.Text = "°30'"
+        Assert.Equal(Main.ColRed.BackColor, Main.txtFGLgms.BackColor)
+        Main.txtFGLgms.Text = "500"
+        Assert.Equal(Main.ColRed.BackColor, Main.txtFGLgms.BackColor)
+        Assert.Equal("", Main.txtFGL.Text)
+    End Sub
+
+    <Fact>
+    Public Sub LatitudeInDegreesMinutesSecondsKeepsItsOwnRules()
+        Start(showErrors:=True)
+        Type(Main.txtFGL, "13.5")
+        Main.txtFGBgms.Text = "120°30'10"""
+        Assert.Contains("Degree value out of range", Main.LblError.Text)
+        Assert.Equal("", Main.txtFL.Text)
+        Main.txtFGBgms.Text = "45°75'0"""
+        Assert.Contains("Minutes value out of range", Main.LblError.Text)
+        Main.txtFGBgms.Text = "30'13°10"""
+        Assert.Equal(Main.ColRed.BackColor, Main.txtFGBgms.BackColor)
+        Main.txtFGBgms.Text = "45°30"
+        Assert.Equal(Main.ColRed.BackColor, Main.txtFGBgms.BackColor)
+        Assert.Equal("", Main.txtFGB.Text)
     End Sub
 
     <Fact>
@@ -68,8 +95,16 @@ Public Class CoordinateTests
         Assert.Contains("out of range", Main.LblError.Text)
         Assert.Equal(Main.ColRed.BackColor, Main.txtFGB.BackColor)
 
+        ' A sign alone is no number yet.
         Main.txtFGB.Text = ""
-        Type(Main.txtFGL, "-180")
+        Type(Main.txtFGB, "-")
+        Assert.Contains("no digit", Main.LblError.Text)
+        Assert.Equal(Main.ColRed.BackColor, Main.txtFGB.BackColor)
+
+        Main.txtFGB.Text = ""
+        Type(Main.txtFGL, "-")
+        Assert.Contains("no digit", Main.LblError.Text)
+        Type(Main.txtFGL, "180")
         Type(Main.txtFGB, ".5")
         Assert.Equal("0" & DT & "5", Main.txtFGB.Text)
         Assert.Equal(Main.ColWin.BackColor, Main.txtFGL.BackColor)

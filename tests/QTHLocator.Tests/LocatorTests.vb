@@ -34,7 +34,21 @@ Public Class LocatorTests
     <Fact>
     Public Sub OwnLocatorMovesDistanceAndDirection()
         Start(ownLocator:="")
+        ' Typed while the other station is empty, the own locator leaves the other inputs free.
+        Type(Main.txtEL, "RJ50")
+        Type(Main.txtOLC, "9F4MGC22")
+        Assert.Equal("13" & DT & "4", Main.txtFGL.Text)
+
+        Main.txtFL.Text = ""
+        Type(Main.txtFL, "AJ40")
+        ' 171° E to 171° W, both at 0.5° N: east across the 180th meridian and back west.
+        Assert.Equal(89.92, Num(Main.txtDirection.Text))
+        Assert.Equal(270.08, Num(Main.TxtRDirection.Text))
+        Assert.Equal("E", Main.LblHR.Text)
+
+        Main.txtFL.Text = ""
         Type(Main.txtFL, "FN31PR")
+        Main.txtEL.Text = ""
         Type(Main.txtEL, "IO91")
 
         ' From the centre of IO91, 1° W 51.5° N.

@@ -15,7 +15,7 @@ Public Class OlcTests
 
     <Fact>
     Public Sub LocatorFollowsPrecisionOfCode()
-        Start()
+        Start(showErrors:=True)
         Type(Main.txtOLC, "9F4MGC22+")
         Assert.Equal("", Main.txtFL.Text)
 
@@ -23,5 +23,12 @@ Public Class OlcTests
         Assert.Equal("JO62QM80GA", Main.txtFL.Text)
         Type(Main.txtOLC, "2")
         Assert.Equal("JO62QM80GA80", Main.txtFL.Text)
+
+        ' A pasted code is checked whole: past twelve characters, and in its first eight.
+        Main.txtOLC.Text = "9F4MGC22+2X22"
+        Assert.Contains("Only the first 12 digits", Main.LblError.Text)
+        Main.txtOLC.Text = "AAAAAAAA+"
+        Assert.Equal(Main.ColRed.BackColor, Main.txtOLC.BackColor)
+        Assert.Equal("", Main.txtFGL.Text)
     End Sub
 End Class

@@ -23,6 +23,14 @@ Public Class RegionTests
         Assert.Equal("43" & DT & "5625", Main.txtFGB.Text)
         Assert.Equal("JN23IN", Main.txtFL.Text)
         Assert.NotEqual("", Main.txtDistanceKM.Text)
+
+        ' Digit 0 is the tenth 0.2° band: 4° + 9 * 0.2° + 0.1°.
+        Main.txtQTHLoc.Text = ""
+        Type(Main.txtQTHLoc, "CD30")
+        Assert.Equal("5" & DT & "9", Main.txtFGL.Text)
+        ' A pasted letter in the fourth place is refused.
+        Main.txtQTHLoc.Text = "CD3X"
+        Assert.Equal(Main.ColRed.BackColor, Main.txtQTHLoc.BackColor)
     End Sub
 
     <Fact>

@@ -11,7 +11,12 @@ Public Class StartTests
         Splash.rbYes.Checked = True
         WaitFor(Function() Main.Visible)
 
-        Assert.Equal("DK7XY", File.ReadAllLines("QTH-Locator.ini")(1))
+        Dim ini As String() = File.ReadAllLines("QTH-Locator.ini")
+        Assert.Equal("DK7XY", ini(1))
+        ' The whole layout that the next start reads, with the first-run colours.
+        Assert.Equal({"[Color]", "Color [Lime]", "Color [Red]"}, ini.Skip(9).Take(3))
+        Assert.Equal(23, ini.Length)
+        Assert.Equal("[End of file]", ini(22))
         Assert.Equal("This program is licensed to ", Main.Label13.Text)
         Assert.Equal("DK7XY", Main.lblLis.Text)
     End Sub
