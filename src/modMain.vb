@@ -140,19 +140,9 @@ Fehler:
     Function EntfernungB(eLaenge As Double, eBreite As Double, fLaenge As Double, fBreite As Double) As Double
         'Entfernung in Grad
         '---------------------------------------------------
-        Dim dLaengeE As Double
-        Dim dLaengeF As Double
-        Dim dBreiteF As Double
-        Dim dBreiteE As Double
-
-        dLaengeE = eLaenge
-        dBreiteE = eBreite
-        dLaengeF = fLaenge
-        dBreiteF = fBreite
-
         Dim res As Double
 
-        res = Math.Sin(dBreiteE * PI / 180) * Math.Sin(dBreiteF * PI / 180) + Math.Cos(dBreiteE * PI / 180) * Math.Cos(dBreiteF * PI / 180) * Math.Cos((dLaengeF - dLaengeE) * PI / 180)
+        res = Math.Sin(eBreite * PI / 180) * Math.Sin(fBreite * PI / 180) + Math.Cos(eBreite * PI / 180) * Math.Cos(fBreite * PI / 180) * Math.Cos((fLaenge - eLaenge) * PI / 180)
 
         ' The result is the central angle in radians from the spherical law of cosines; the inputs
         ' are in degrees.
@@ -234,18 +224,16 @@ Fehler:
         B = Math.Cos((dLaengeE - dLaengeF) * (PI / 180)) * Math.Cos(dBreiteE) * Math.Cos(dBreiteF) + Math.Sin(dBreiteE) * Math.Sin(dBreiteF)
 
         RHer = Math.Acos(a / Math.Sqrt(1 - (B * B))) * (180 / PI)
-        Dim Wert As Single
-        Wert = Math.Sign(RHer)
 
         Dim Regel As Single
         ' The halves are mirrored against RichtungHin: with F east of E the way back points west,
         ' hence 360 minus the angle.
         Regel = DeltaLaenge(dLaengeE, dLaengeF)
         If Regel > 0 And Regel <= 360 Then
-            RichtungHer = CStr(Math.Round((360 - RHer), 2))
+            RichtungHer = Math.Round(360 - RHer, 2)
         End If
         If Regel <= 0 Then
-            RichtungHer = CStr(Math.Round((RHer), 2))
+            RichtungHer = Math.Round(RHer, 2)
         End If
 
         Exit Function
@@ -525,13 +513,6 @@ Fehler:
     End Function
 
     Function DeltaLaenge(eigeneLaenge As Double, fremdeLaenge As Double) As Double
-        Dim dLaengeE As Double
-        Dim dLaengeF As Double
-        Dim VZeL As Integer = Math.Sign(eigeneLaenge)
-        Dim VZfL As Integer = Math.Sign(fremdeLaenge)
-
-        dLaengeE = eigeneLaenge
-        dLaengeF = fremdeLaenge
         ' The result is F minus E wrapped into -180..180, positive when F lies east of E. For E =
         ' 170, F = -170 the raw -340 becomes +20; for E = -170, F = 170 it becomes -20.
         Dim DLaenge As Double = fremdeLaenge - eigeneLaenge
@@ -541,10 +522,6 @@ Fehler:
             DLaenge = 360 - Math.Abs(DLaenge)
             If DLaenge > 180 Then
                 DLaenge = DLaenge - 360
-                DLaenge = 360 + DLaenge
-                DLaenge = DLaenge - 360
-            Else
-                DLaenge = DLaenge
             End If
         End If
         If fremdeLaenge - eigeneLaenge < -180 Then DeltaLaenge = DLaenge
@@ -558,6 +535,5 @@ Fehler:
         ' Drops a "DOMAIN\" prefix; without a backslash IndexOf gives -1 and the whole name is
         ' kept.
         BenutzerName = s.Substring(s.IndexOf("\") + 1)
-        s = Nothing
     End Function
 End Module
