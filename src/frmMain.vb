@@ -167,9 +167,9 @@ Partial Public Class frmMain
             sw.WriteLine(dBmax)
             sw.WriteLine(dBmin)
             sw.WriteLine("[Color]")
-            ' Colours are boxed, so WriteLine(Object) writes whatever ToString returns for them.
-            sw.WriteLine(CObj(colA))
-            sw.WriteLine(CObj(colB))
+            ' Colours are written as their ToString text, such as "Color [Lime]".
+            sw.WriteLine(colA)
+            sw.WriteLine(colB)
             ' Flags are written as the literal text "True" or "False", one line per flag, in the
             ' same order as the display settings are applied at load.
             If bolSEM = True Then

@@ -18,12 +18,10 @@ Public Class frmMap
         ' exits when bolMap is True, so opening the map does not rewrite cbRegion, clear fields or
         ' recalculate. It is set back to False only as the last step.
         bolMap = True
-        ' IndexOf returns the zero-based position of the current cbRegion text. The "+ 2" here and
-        ' the "− 1" on the next line net to index + 1, so item 0 gives "1" and item 55 gives "56".
-        ' If the text is not one of the items, IndexOf returns −1 and sReg becomes "0". No Case
-        ' matches "0", so no button is checked.
-        sReg = CStr(frmMain.cbRegion.Items.IndexOf(frmMain.cbRegion.Text) + 2)
-        sReg = CStr(CInt(sReg) - 1)
+        ' IndexOf returns the zero-based position of the current cbRegion text, so item 0 gives "1"
+        ' and item 55 gives "56". If the text is not one of the items, IndexOf returns −1 and sReg
+        ' becomes "0". No Case matches "0", so no button is checked.
+        sReg = CStr(frmMain.cbRegion.Items.IndexOf(frmMain.cbRegion.Text) + 1)
 
         ' Checks the button for the region that cbRegion showed when the map opened. bolMap keeps
         ' the handler of that button from running.

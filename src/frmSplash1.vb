@@ -76,7 +76,7 @@ Public NotInheritable Class frmSplash1
                 FrmUser.CbSEM.Checked = False
             End If
 
-            ' Replaces the separator found at 272, but lblDT keeps the value set from the culture.
+            ' Replaces the separator found from the culture, but lblDT keeps that value.
             sDT = sr.ReadLine
 
             ' The eight display flags in the order frmMain and FrmUser write them; FrmMain_Load
@@ -162,8 +162,6 @@ error_Handler:
         ' Achtung für die Release muss "QTH-Locator.ini" heißen, in der Entwicklung "Samples.txt"!
         '------------------------------------------------------------------------------------------------
         On Error GoTo Fehlerbehandlung
-        Dim result As Integer
-
         ' The whole file is rewritten in the line order that the load step expects; a write
         ' failure only shows the message and leaves the prompt visible.
         Using sw As New StreamWriter("QTH-Locator.ini")
@@ -182,8 +180,8 @@ error_Handler:
             sw.WriteLine(dBmax)
             sw.WriteLine(dBmin)
             sw.WriteLine("[Color]")
-            sw.WriteLine(CObj(colA))
-            sw.WriteLine(CObj(colB))
+            sw.WriteLine(colA)
+            sw.WriteLine(colB)
             sw.WriteLine(bolSEM)
             sw.WriteLine(sDT)
             For Each bolAnzeige As Boolean In {bolKM, bolMI, bolNM, bolKM84, bolMI84, bolNM84, bolDir, bolRDir}
@@ -211,7 +209,7 @@ error_Handler:
         Timer2.Enabled = True
         Exit Sub
 Fehlerbehandlung:
-        result = MsgBox("Es ist ein Fehler aufgetreten." +
+        MsgBox("Es ist ein Fehler aufgetreten." +
             vbCrLf + "Vermutlich haben Sie keinen Vollzugriff auf den Installationsordner." +
             vbCrLf + "Bei Windows 7, 8 oder 10 sollten Sie das Programmm nicht auf C: installieren.", vbCritical, "Fehler beim Schreibzugriff auf die INI-Datei")
         'Ende Splash1
