@@ -4,8 +4,6 @@ Option Explicit On
 Partial Public Class frmMain
   Inherits System.Windows.Forms.Form
 
-  'Wird vom Windows Form-Designer benötigt.
-
   ''' <summary>
   ''' Checks an old-style QTH locator one character at a time, up to 5 characters, so a partly typed
   ''' entry is checked only as far as it goes. On the first failure it colours the box red, clears

@@ -17,8 +17,8 @@ Partial Module modMain
 
 
     Public Function BrLa2OLC(sBreite As String, sLaenge As String) As String
-        Dim m_sBreite As Double
-        Dim m_sLaenge As Double
+        Dim dBreite As Double
+        Dim dLaenge As Double
         Dim sOLC As String
 
         ' Any failure jumps to errHandler, so non-numeric or empty text in either argument yields
@@ -27,8 +27,8 @@ Partial Module modMain
         ' Offsets make both values non-negative: latitude becomes 0..180 and longitude 0..360. For
         ' example, 48.5 becomes 138.5, so Int(138.5 / 20) = 6 gives "8" and leaves a remainder of
         ' 18.5.
-        m_sBreite = CDbl(sBreite) + 90
-        m_sLaenge = CDbl(sLaenge) + 180
+        dBreite = CDbl(sBreite) + 90
+        dLaenge = CDbl(sLaenge) + 180
 
         'Breitegrad
         Dim br1 As Double
@@ -72,9 +72,9 @@ Partial Module modMain
         'Nun geht es daran für die Breiten- und Längengrade die Blöcke zu bestimmen und den OLC-Code zu bilden
 
         'Breite
-        br1 = Int(m_sBreite / 20)
+        br1 = Int(dBreite / 20)
         sBr1 = OLCcode(br1)
-        RestBr = m_sBreite - (br1 * 20)
+        RestBr = dBreite - (br1 * 20)
 
         ' Each step is 1/20 of the previous one (20, 1, 0.05, 0.0025, 0.000125), so every quotient
         ' should fall in 0..19.
@@ -100,9 +100,9 @@ Partial Module modMain
         RestBr = RestBr - (br6 * 0.000025)
 
         ' Längengrad
-        la1 = Int(m_sLaenge / 20)
+        la1 = Int(dLaenge / 20)
         sLa1 = OLCcode(la1)
-        RestLa = m_sLaenge - (la1 * 20)
+        RestLa = dLaenge - (la1 * 20)
 
         la2 = Int(RestLa / 1)
         sLa2 = OLCcode(la2)
