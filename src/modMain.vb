@@ -49,7 +49,7 @@ Partial Module modMain
     ''' Equatorial radius of the WGS 84 ellipsoid in km.
     ''' </summary>
     Public RE As Double = 6378.137
-    Public PI As Double = 3.141592653589793
+    Public PI As Double = Math.PI
 
     Public BreiteGBgms As Byte = 0
     Public LaengeGLgms As Byte = 0
