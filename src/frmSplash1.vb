@@ -76,7 +76,7 @@ Public NotInheritable Class frmSplash1
                 FrmUser.CbSEM.Checked = False
             End If
 
-            ' Replaces the separator found from the culture, but lblDT keeps that value.
+            ' Replaces the separator taken from the culture above; lblDT keeps the culture's one.
             sDT = sr.ReadLine
 
             ' The eight display flags in the order frmMain and FrmUser write them; FrmMain_Load
